@@ -27,6 +27,13 @@ Partial Class Form1
         Me.txtProcurarImagens = New System.Windows.Forms.TextBox()
         Me.picImagem = New System.Windows.Forms.PictureBox()
         Me.dgvImagens = New System.Windows.Forms.DataGridView()
+        Me.colFileID = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colUser = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colDescription = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colDateTime = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colFileSize = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colFileName = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.colFileRaw = New System.Windows.Forms.DataGridViewImageColumn()
         Me.btnAtualizarRegistro = New System.Windows.Forms.Button()
         Me.btnLogout = New System.Windows.Forms.Button()
         Me.btnDeletarImagem = New System.Windows.Forms.Button()
@@ -99,6 +106,7 @@ Partial Class Form1
         Me.dgvImagens.AllowUserToDeleteRows = False
         Me.dgvImagens.AutoSizeRowsMode = System.Windows.Forms.DataGridViewAutoSizeRowsMode.DisplayedCells
         Me.dgvImagens.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.dgvImagens.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.colFileID, Me.colUser, Me.colDescription, Me.colDateTime, Me.colFileSize, Me.colFileName, Me.colFileRaw})
         Me.dgvImagens.Location = New System.Drawing.Point(22, 225)
         Me.dgvImagens.Name = "dgvImagens"
         Me.dgvImagens.ReadOnly = True
@@ -107,6 +115,48 @@ Partial Class Form1
         Me.dgvImagens.Size = New System.Drawing.Size(859, 494)
         Me.dgvImagens.TabIndex = 42
         Me.dgvImagens.TabStop = False
+        '
+        'colFileID
+        '
+        Me.colFileID.DataPropertyName = "FileID"
+        Me.colFileID.HeaderText = "FileID"
+        Me.colFileID.Name = "colFileID"
+        '
+        'colUser
+        '
+        Me.colUser.DataPropertyName = "User"
+        Me.colUser.HeaderText = "User"
+        Me.colUser.Name = "colUser"
+        '
+        'colDescription
+        '
+        Me.colDescription.DataPropertyName = "Description"
+        Me.colDescription.HeaderText = "Description"
+        Me.colDescription.Name = "colDescription"
+        '
+        'colDateTime
+        '
+        Me.colDateTime.DataPropertyName = "DateTime"
+        Me.colDateTime.HeaderText = "DateTime"
+        Me.colDateTime.Name = "colDateTime"
+        '
+        'colFileSize
+        '
+        Me.colFileSize.DataPropertyName = "FileSize"
+        Me.colFileSize.HeaderText = "FileSize"
+        Me.colFileSize.Name = "colFileSize"
+        '
+        'colFileName
+        '
+        Me.colFileName.DataPropertyName = "FileName"
+        Me.colFileName.HeaderText = "FileName"
+        Me.colFileName.Name = "colFileName"
+        '
+        'colFileRaw
+        '
+        Me.colFileRaw.DataPropertyName = "FileRaw"
+        Me.colFileRaw.HeaderText = "FileRaw"
+        Me.colFileRaw.Name = "colFileRaw"
         '
         'btnAtualizarRegistro
         '
@@ -396,4 +446,11 @@ Partial Class Form1
     Friend WithEvents txtNomeAlbum As TextBox
     Friend WithEvents Label10 As Label
     Friend WithEvents cboImagens As ComboBox
+    Friend WithEvents colFileID As DataGridViewTextBoxColumn
+    Friend WithEvents colUser As DataGridViewTextBoxColumn
+    Friend WithEvents colDescription As DataGridViewTextBoxColumn
+    Friend WithEvents colDateTime As DataGridViewTextBoxColumn
+    Friend WithEvents colFileSize As DataGridViewTextBoxColumn
+    Friend WithEvents colFileName As DataGridViewTextBoxColumn
+    Friend WithEvents colFileRaw As DataGridViewImageColumn
 End Class

@@ -61,8 +61,8 @@ Public Class Form1
 
             myAdapter.Update(ct)
             mySQLConn.Close()
-            ' Column 6 is FileRaw, the seventh column in the CREATE TABLE order. The grid
-            ' generates an image column for the byte array, which is why this cast works.
+            ' Column 6 is FileRaw, the seventh column in the CREATE TABLE order. The designer
+            ' declares it as an image column, which is why this cast works.
             DirectCast(dgvImagens.Columns(6), DataGridViewImageColumn).ImageLayout = DataGridViewImageCellLayout.Stretch
             dgvImagens.RowsDefaultCellStyle.WrapMode = DataGridViewTriState.True
 
