@@ -6,6 +6,9 @@ Public Class Form1Tests
     Private form As Form1
 
     Public Sub New()
+        ' Mono's file dialog opens on the desktop folder when its last folder is gone, and stops
+        ' at a message box when that is missing too.
+        Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
         Directory.CreateDirectory(dir)
         File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ImagensDB.db3"), Path.Combine(dir, "ImagensDB.db3"))
         Directory.SetCurrentDirectory(dir)
