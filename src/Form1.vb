@@ -261,6 +261,8 @@ Public Class Form1
     Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         If MessageBox.Show("Deseja Encerrar o programa?", "Encerrar", MessageBoxButtons.YesNo) = DialogResult.Yes Then
             Application.ExitThread()
+        Else
+            e.Cancel = True
         End If
     End Sub
 

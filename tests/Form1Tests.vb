@@ -17,7 +17,7 @@ Public Class Form1Tests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not form.IsDisposed Then Act(AddressOf form.Close, no:=True)
+        If Not form.IsDisposed Then Quit(AddressOf form.Close)
         Directory.Delete(dir, True)
     End Sub
 
@@ -75,14 +75,19 @@ Public Class Form1Tests
         Return table
     End Function
 
-    ' Closes the window, answering No (it closes all the same), and starts the program again.
-    ' Returns the captions of the boxes that the closing showed.
-    Private Function Restart() As List(Of String)
-        Dim captions = Act(AddressOf form.Close, no:=True)
+    ' Runs the action inside a message loop, as in the program, answering Yes, which ends the loop.
+    ' Returns the captions of the boxes that it showed.
+    Private Function Quit(action As Action) As List(Of String)
+        form.BeginInvoke(action)
+        Return Act(Sub() Application.Run(form))
+    End Function
+
+    ' Closes the window, answering Yes, and starts the program again.
+    Private Sub Restart()
+        Quit(AddressOf form.Close)
         form = New Form1()
         Act(AddressOf form.Show)
-        Return captions
-    End Function
+    End Sub
 
     <Fact>
     Public Sub StartListsAlbumsAndShowsTheFirstAlbumsImages()
@@ -206,13 +211,12 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub LeavingAsksAndYesEndsTheProgram()
-        Assert.Equal({"Encerrar"}, Restart())
-        Assert.Equal({"Encerrar"}, Act(AddressOf form.btnLogout.PerformClick, no:=True))
-        Assert.True(form.Visible)
-        ' Yes ends the message loop, so the click runs inside one, as in the program.
-        form.BeginInvoke(New Action(AddressOf form.btnLogout.PerformClick))
-        Assert.Equal({"Encerrar"}, Act(Sub() Application.Run(form)))
+    Public Sub LeavingAsksAndOnlyYesEndsTheProgram()
+        For Each leave In New Action() {AddressOf form.Close, AddressOf form.btnLogout.PerformClick}
+            Assert.Equal({"Encerrar"}, Act(leave, no:=True))
+            Assert.True(form.Visible)
+        Next
+        Assert.Equal({"Encerrar"}, Quit(AddressOf form.btnLogout.PerformClick))
         Assert.True(form.IsDisposed)
     End Sub
 End Class
