@@ -117,7 +117,7 @@ Public Class Form1
         txtDescricao.Text = dgvImagens.Item(2, CurrentLine).Value
         txtDataHora.Text = dgvImagens.Item(3, CurrentLine).Value
 
-        txtNomeArquivo.Select(txtTamanhoArquivo.Text.Length, 0)
+        txtNomeArquivo.Select(txtNomeArquivo.Text.Length, 0)
 
         myBytes = DirectCast(dgvImagens.Item(6, CurrentLine).Value, Byte())
         Dim MyMemoryStream As New MemoryStream(myBytes)
@@ -147,7 +147,7 @@ Public Class Form1
             Dim ImageFileName As String = LoadFileName
             Dim ImageFileStream As New FileStream(ImageFileName, FileMode.Open, FileAccess.Read)
             Dim intFileLen As UInteger = ImageFileStream.Length
-            Dim MyBytes(CType(intFileLen, Integer)) As Byte
+            Dim MyBytes(CType(intFileLen, Integer) - 1) As Byte
             ImageFileStream.Read(MyBytes, 0, intFileLen)
             ImageFileStream.Close()
             ' Keeps only the part after the last backslash, e.g. "dir\a.jpg" gives "a.jpg".
@@ -197,6 +197,7 @@ Public Class Form1
         '' Chamada a Base de Dados SQLite
         mySQLConn = New SQLiteConnection()
         mySQLConn.ConnectionString = "Data Source=" & nomeBD
+        Dim sdr As SQLiteDataReader = Nothing
 
         Try
             mySQLConn.Open()
@@ -206,7 +207,7 @@ Public Class Form1
             cmd.Connection = mySQLConn
             cmd.CommandText = strSQLQuery
 
-            Dim sdr As SQLiteDataReader = cmd.ExecuteReader()
+            sdr = cmd.ExecuteReader()
             sdr.Read()
             ' The byte count comes from the selected row's size field, not from the BLOB.
             Dim FileSize As Integer = Val(txtTamanhoArquivo.Text)
@@ -222,6 +223,7 @@ Public Class Form1
         Catch ex As Exception
             MsgBox(ex.Message)
         Finally
+            If sdr IsNot Nothing Then sdr.Close()
             mySQLConn.Dispose()
         End Try
     End Sub
@@ -238,6 +240,7 @@ Public Class Form1
 
             cmd = New SQLiteCommand(strSQLQuery, mySQLConn)
             Dim sdr As SQLiteDataReader = cmd.ExecuteReader()
+            sdr.Close()
             MsgBox("Imagem Deletada com sucesso...")
             mySQLConn.Close()
             NaoOcupado = True
@@ -288,6 +291,7 @@ Public Class Form1
             cmd.Parameters.AddWithValue("@TamanhoArquivo", txtTamanhoArquivo.Text)
             cmd.Parameters.AddWithValue("@NomeArquivo", txtNomeArquivo.Text)
             Dim sdr As SQLiteDataReader = cmd.ExecuteReader()
+            sdr.Close()
             mySQLConn.Close()
             MsgBox("Dados Atualizados com sucesso...")
             NaoOcupado = True
@@ -362,6 +366,7 @@ Public Class Form1
                 cboAlbumAtual.Items.Add(sdr("AlbumName"))
                 cboImagens.Items.Add(sdr("AlbumTable"))
             End While
+            sdr.Close()
 
             mySQLConn.Close()
 
@@ -423,7 +428,6 @@ Public Class Form1
         ' "image4" and "image12" becomes "image13".
         Dim minhaTabela As String = cboImagens.Items(cboImagens.Items.Count - 1)
         Dim meuAlbum As String = txtNomeAlbum.Text
-        meuAlbum = QuoteString(meuAlbum)
 
         ' Mid is 1-based, so position 6 is the first digit after "image".
         If Len(minhaTabela) < 7 Then

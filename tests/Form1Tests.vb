@@ -124,7 +124,7 @@ Public Class Form1Tests
         Dim row = Query("SELECT * FROM image1").Rows(0)
         Dim bytes = File.ReadAllBytes(jpg)
         Assert.Equal(bytes.Length.ToString, row("FileSize"))
-        Assert.Equal(bytes, CType(row("FileRaw"), Byte()).Take(bytes.Length))
+        Assert.Equal(bytes, row("FileRaw"))
         Assert.Equal(1, form.dgvImagens.Rows.Count)
     End Sub
 
