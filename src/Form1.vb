@@ -46,10 +46,9 @@ Public Class Form1
 
         Try
             mySQLConn.Open()
-            Dim strNomeTabela As String = nomeTabela
 
             '' Cria o Comando do SQL SELECT
-            Dim strSQLQuery As String = "SELECT * FROM " & strNomeTabela
+            Dim strSQLQuery As String = "SELECT * FROM " & nomeTabela
             cmd = New SQLiteCommand(strSQLQuery, mySQLConn)
             myAdapter.SelectCommand = cmd
             myAdapter.Fill(ct)
@@ -154,10 +153,9 @@ Public Class Form1
             ImageFileName = LoadFileName.Substring(LoadFileName.LastIndexOf("\") + 1)
 
             mySQLConn.Open()
-            Dim strNomeTabela As String = nomeTabela
 
             '' Cria o Comando do SQL INSERT INTO 
-            Dim strSQLQuery As String = "INSERT INTO " & strNomeTabela & " Values(NULL, @Usuario, @Descricao, @Data, @TamanhoArquivo, @NomeArquivo, @Imagem)"
+            Dim strSQLQuery As String = "INSERT INTO " & nomeTabela & " Values(NULL, @Usuario, @Descricao, @Data, @TamanhoArquivo, @NomeArquivo, @Imagem)"
             ' This reuses the command created by the last load, so CarregaGrid or GetAlbums must
             ' have run first.
             cmd.Connection = mySQLConn
@@ -201,9 +199,8 @@ Public Class Form1
 
         Try
             mySQLConn.Open()
-            Dim strNomeTabela As String = nomeTabela
             '' Cria o Comando do SQL SELECT
-            Dim strSQLQuery As String = "SELECT * FROM " & strNomeTabela & " WHERE (FileID = '" & GridRegistro.ToString & "')"
+            Dim strSQLQuery As String = "SELECT * FROM " & nomeTabela & " WHERE (FileID = '" & GridRegistro.ToString & "')"
             cmd.Connection = mySQLConn
             cmd.CommandText = strSQLQuery
 
@@ -235,8 +232,7 @@ Public Class Form1
 
         Try
             mySQLConn.Open()
-            Dim strNomeTabela As String = nomeTabela
-            Dim strSQLQuery As String = "DELETE FROM " & strNomeTabela & " WHERE FileID = '" & GridRegistro.ToString & "'"
+            Dim strSQLQuery As String = "DELETE FROM " & nomeTabela & " WHERE FileID = '" & GridRegistro.ToString & "'"
 
             cmd = New SQLiteCommand(strSQLQuery, mySQLConn)
             Dim sdr As SQLiteDataReader = cmd.ExecuteReader()
@@ -277,9 +273,8 @@ Public Class Form1
 
         Try
             mySQLConn.Open()
-            Dim strNomeTabela As String = nomeTabela
             '' Cria o Comando do SQL UPDATE
-            Dim strSQLQuery As String = "UPDATE " & strNomeTabela & " SET User=@Usuario" &
+            Dim strSQLQuery As String = "UPDATE " & nomeTabela & " SET User=@Usuario" &
                 ",Description=@Descricao,DateTime=@Data,FileSize=@TamanhoArquivo" &
                 ",FileName=@NomeArquivo WHERE FileID = '" & GridRegistro.ToString & "'"
 
@@ -486,9 +481,8 @@ Public Class Form1
         Try
             mySQLConn.Open()
 
-            Dim strNomeTabela As String = minhaTabela
             '' Cria o Comando do SQL CREATE TABLE
-            Dim strSQLQuery As String = "CREATE TABLE """ & strNomeTabela & """ (FileID INTEGER NOT NULL " &
+            Dim strSQLQuery As String = "CREATE TABLE """ & minhaTabela & """ (FileID INTEGER NOT NULL " &
                     "PRIMARY KEY AUTOINCREMENT,User TEXT NOT NULL, Description Text NOT NULL,DateTime TEXT NOT NULL, " &
                     "FileSize TEXT NOT NULL,FileName TEXT NOT NULL, FileRaw BLOB)"
 
