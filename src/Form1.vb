@@ -145,8 +145,8 @@ Public Class Form1
         Try
             Dim ImageFileName As String = LoadFileName
             Dim ImageFileStream As New FileStream(ImageFileName, FileMode.Open, FileAccess.Read)
-            Dim intFileLen As UInteger = ImageFileStream.Length
-            Dim MyBytes(CType(intFileLen, Integer) - 1) As Byte
+            Dim intFileLen As Integer = ImageFileStream.Length
+            Dim MyBytes(intFileLen - 1) As Byte
             ImageFileStream.Read(MyBytes, 0, intFileLen)
             ImageFileStream.Close()
             ' Keeps only the part after the last backslash, e.g. "dir\a.jpg" gives "a.jpg".
