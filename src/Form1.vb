@@ -9,14 +9,14 @@ Public Class Form1
 
     Dim ct As New DataTable
     Dim AlterarDados As Boolean = False
-    Dim NaoOcupado As Boolean = False
+    Dim Ocupado As Boolean = False
     Dim GridRegistro As Integer
     Dim nomeBD As String = "ImagensDB.db3"
     Dim nomeTabela As String
     Dim iniciar As Boolean = True
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        NaoOcupado = True
+        Ocupado = True
         GetAlbums()
         Me.Size = New Size(1395, 777)
         Me.CenterToScreen()
@@ -24,7 +24,7 @@ Public Class Form1
         ' This fires SelectedIndexChanged. It needs at least one row in albums, otherwise index 0
         ' is out of range.
         cboAlbumAtual.SelectedIndex = 0
-        NaoOcupado = False
+        Ocupado = False
     End Sub
 
 
@@ -100,7 +100,7 @@ Public Class Form1
         Dim myBytes() As Byte
 
 
-        Me.NaoOcupado = True
+        Me.Ocupado = True
 
         CurrentLine = dgvImagens.CurrentRow.Index
         ' Columns 0 to 5 are FileID, User, Description, DateTime, FileSize and FileName, in table
@@ -127,7 +127,7 @@ Public Class Form1
         ' the highlighted row itself.
         GridRegistro = dgvImagens.Item(0, CurrentLine).Value
 
-        Me.NaoOcupado = False
+        Me.Ocupado = False
 
     End Sub
 
@@ -174,9 +174,9 @@ Public Class Form1
             mySQLConn.Close()
             MsgBox("Arquivo imagem salvo como BLOB")
 
-            NaoOcupado = True
+            Ocupado = True
             CarregaGrid()
-            NaoOcupado = False
+            Ocupado = False
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -239,9 +239,9 @@ Public Class Form1
             sdr.Close()
             MsgBox("Imagem Deletada com sucesso...")
             mySQLConn.Close()
-            NaoOcupado = True
+            Ocupado = True
             CarregaGrid()
-            NaoOcupado = False
+            Ocupado = False
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -289,9 +289,9 @@ Public Class Form1
             sdr.Close()
             mySQLConn.Close()
             MsgBox("Dados Atualizados com sucesso...")
-            NaoOcupado = True
+            Ocupado = True
             CarregaGrid()
-            NaoOcupado = False
+            Ocupado = False
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -382,10 +382,10 @@ Public Class Form1
         ' Form1_Load sets SelectedIndex after it has already loaded the grid. The first change is
         ' skipped to avoid loading twice.
         If iniciar = False Then
-            NaoOcupado = True
+            Ocupado = True
             nomeTabela = cboImagens.Text
             CarregaGrid()
-            NaoOcupado = False
+            Ocupado = False
         End If
         cboAlbumAtual.Select(cboAlbumAtual.Text.Length, 0)
         iniciar = False
@@ -462,9 +462,9 @@ Public Class Form1
             txtNomeAlbum.Text = ""
             MsgBox("Álbum criado com sucesso...")
 
-            NaoOcupado = True
+            Ocupado = True
             CarregaGrid()
-            NaoOcupado = False
+            Ocupado = False
 
         Catch ex As Exception
             MsgBox(ex.Message)
