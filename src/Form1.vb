@@ -74,7 +74,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub dgvImagens_CellContentClick_1(sender As Object, e As DataGridViewCellEventArgs) Handles dgvImagens.CellContentClick
+    Private Sub dgvImagens_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles dgvImagens.CellContentClick
         Dim Current_Line As Integer
         Dim myBytes() As Byte
         Current_Line = e.RowIndex
